@@ -1060,7 +1060,7 @@ namespace SuperbarMonitor.CPU
 			chb_trans_fg.Checked = My.MySettingsProperty.Settings.chb_trans_fg;
 			udbhighcpu.Value = My.MySettingsProperty.Settings.udbhighcpu;
 			udbcriticalcpu.Value = My.MySettingsProperty.Settings.udbcriticalcpu;
-			tbinterval.Value = My.MySettingsProperty.Settings.tbinterval;
+			tbinterval.Value = Convert.ToInt32(My.MySettingsProperty.Settings.tbinterval);
 			Label1.Text = Convert.ToString(tbinterval.Value);
 		}
 
@@ -1077,7 +1077,7 @@ namespace SuperbarMonitor.CPU
 		{
 			Timer1.Interval = tbinterval.Value * 250;
 			Label1.Text = Convert.ToString(Timer1.Interval / 1000d) + " sec";
-			My.MySettingsProperty.Settings.tbinterval = tbinterval.Value;
+			My.MySettingsProperty.Settings.tbinterval = Convert.ToString(tbinterval.Value);
 		}
 
 		public void TaskBarIcon(object sender, EventArgs e)
@@ -1171,7 +1171,7 @@ namespace SuperbarMonitor.CPU
 
 		private void Icon_cpu()
 		{
-			TBM.SetOverlayIcon(this.Handle, SuperbarMonitor.CPU.My.Resources.Resources.cpu5, "cpu");
+			TBM.SetOverlayIcon(this.Handle, My.Resources.Resources.cpu5, "cpu");
 			object IconSize = My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\Microsoft\\Windows\\CurrentVersion\\Explorer\\Advanced", "TaskbarSmallIcons", null);
 			if (global::Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(IconSize, 1, false)) {
 				ShowIcon = true;

@@ -53,6 +53,16 @@ Namespace My.Resources
         '''<summary>
         '''  looks up a localized resource of type System.Drawing.Icon similar to (Icon).
         '''</summary>
+        Public ReadOnly Property cpu5() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("cpu5", resourceCulture)
+                Return CType(obj,System.Drawing.Icon)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  looks up a localized resource of type System.Drawing.Icon similar to (Icon).
+        '''</summary>
         Public ReadOnly Property minus() As System.Drawing.Icon
             Get
                 Dim obj As Object = ResourceManager.GetObject("minus", resourceCulture)
