@@ -51,7 +51,7 @@ Public Class Main
       chbDisableSidebar.Checked = My.Settings.chbDisableSidebar
       chbDisableAero.Checked = My.Settings.chbDisableAero
       rbDefaultbatterylevels.Checked = My.Settings.rbDefaultbatterylevels
-      rbDefaultbatterylevels.Checked = My.Settings.rbCustombatterylevels
+      rbCustombatterylevels.Checked = My.Settings.rbCustombatterylevels
       udbLowbatterylevel.Value = My.Settings.udbLowbatterylevel
       udbCriticalbatterylevel.Value = My.Settings.udbCriticalbatterylevel
       cbo_overlayicon_ac.SelectedIndex = My.Settings.cbo_overlayicon_ac
@@ -685,7 +685,7 @@ Public Class Main
       My.Settings.rbDefaultbatterylevels = rbDefaultbatterylevels.Checked
    End Sub
    Private Sub rbCustombatterylevels_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustombatterylevels.CheckedChanged
-      My.Settings.rbCustombatterylevels = rbDefaultbatterylevels.Checked
+      My.Settings.rbCustombatterylevels = rbCustombatterylevels.Checked
    End Sub
    Private Sub udbLowbatterylevel_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udbLowbatterylevel.Click
       My.Settings.udbLowbatterylevel = udbLowbatterylevel.Value
@@ -776,7 +776,7 @@ Public Class Main
          End If
       End If
       My.Settings.rbDefaultbatterylevels = rbDefaultbatterylevels.Checked
-      My.Settings.rbCustombatterylevels = rbDefaultbatterylevels.Checked
+      My.Settings.rbCustombatterylevels = rbCustombatterylevels.Checked
       My.Settings.udbLowbatterylevel = udbLowbatterylevel.Value
       My.Settings.udbCriticalbatterylevel = udbCriticalbatterylevel.Value
    End Sub
