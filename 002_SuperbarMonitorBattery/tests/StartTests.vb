@@ -1,0 +1,30 @@
+Imports Xunit
+
+Public Class StartTests
+    Inherits MainFormTest
+
+    <Fact>
+    Public Sub StartShowsTheTabsAndTheVersion()
+        Battery(45, "Discharging")
+        Start()
+        Assert.Equal({"Status", "Options", "Appearance", "About"}, Form.Tabs.TabPages.Cast(Of TabPage).Select(Function(page) page.Text))
+        Assert.Equal("SuperbarMonitor.Battery 1.0", Form.lblVersion.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RefreshRateSetsTheTimerInterval()
+        Battery(45, "Discharging")
+        Start()
+        Form.nud_refreshrate.Value = 2500
+        Assert.Equal(2500, Form.Timer1.Interval)
+    End Sub
+
+    <Fact>
+    Public Sub FormIsLoadedFindsOpenFormsInAnyCase()
+        Battery(45, "Discharging")
+        Start()
+        Assert.True(Form.FormIsLoaded("MAIN"))
+        Assert.False(Form.FormIsLoaded("Options"))
+    End Sub
+
+End Class
