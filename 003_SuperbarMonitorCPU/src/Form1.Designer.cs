@@ -1287,7 +1287,6 @@ namespace SuperbarMonitor.CPU
 
 		private void udbhighcpu_ValueChanged(object sender, EventArgs e)
 		{
-			My.MySettingsProperty.Settings.udbhighcpu = udbhighcpu.Value;
 			if (udbhighcpu.Value > udbcriticalcpu.Value) {
 				if ((udbcriticalcpu.Value == 0)) {
 					udbhighcpu.Value = udbcriticalcpu.Value;
@@ -1295,6 +1294,7 @@ namespace SuperbarMonitor.CPU
 					udbhighcpu.Value = udbcriticalcpu.Value - 1;
 				}
 			}
+			My.MySettingsProperty.Settings.udbhighcpu = udbhighcpu.Value;
 		}
 
 		private void udbcriticalcpu_ValueChanged(object sender, EventArgs e)
@@ -1307,6 +1307,7 @@ namespace SuperbarMonitor.CPU
 					udbhighcpu.Value = udbcriticalcpu.Value - 1;
 				}
 			}
+			My.MySettingsProperty.Settings.udbhighcpu = udbhighcpu.Value;
 		}
 
 		private void tbinterval_Scroll(object sender, EventArgs e)
