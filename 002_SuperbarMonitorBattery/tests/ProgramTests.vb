@@ -16,10 +16,11 @@ Public Class ProgramTests
         Dim domain = AppDomain.CreateDomain("SuperbarMonitorBattery", Nothing, AppDomain.CurrentDomain.SetupInformation)
         Dim program As New Thread(Sub() domain.ExecuteAssembly(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SuperbarMonitorBattery.exe")))
         program.Start()
-        Do
+        For attempt = 1 To 100
             Thread.Sleep(100)
             domain.DoCallBack(AddressOf CountForms)
-        Loop Until CInt(domain.GetData("forms")) > 0
+            If CInt(domain.GetData("forms")) > 0 Then Exit For
+        Next
         domain.DoCallBack(work)
         Assert.True(program.Join(10000))
         Return domain

@@ -22,11 +22,11 @@ namespace CPUTests
 			AppDomain domain = AppDomain.CreateDomain("SuperbarMonitorCPU", null, AppDomain.CurrentDomain.SetupInformation);
 			var program = new Thread(() => domain.ExecuteAssembly(Program));
 			program.Start();
-			do
+			for (int attempt = 0; attempt < 100 && (int)(domain.GetData("forms") ?? 0) == 0; attempt++)
 			{
 				Thread.Sleep(100);
 				domain.DoCallBack(CountForms);
-			} while ((int)domain.GetData("forms") == 0);
+			}
 			domain.DoCallBack(work);
 			Assert.True(program.Join(10000));
 			return domain;
