@@ -13,7 +13,9 @@ Public Class ProgramTests
     Private Const RunKey As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run"
 
     Private Shared Function RunProgram(work As CrossAppDomainDelegate) As AppDomain
-        Dim domain = AppDomain.CreateDomain("SuperbarMonitorBattery", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Dim setup = AppDomain.CurrentDomain.SetupInformation
+        setup.ConfigurationFile = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SuperbarMonitorBattery.exe.config")
+        Dim domain = AppDomain.CreateDomain("SuperbarMonitorBattery", Nothing, setup)
         Dim program As New Thread(Sub() domain.ExecuteAssembly(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SuperbarMonitorBattery.exe")))
         program.Start()
         For attempt = 1 To 100
@@ -71,7 +73,7 @@ Public Class ProgramTests
 
     Private Shared Sub ReadSettings()
         OnForm(Sub(form)
-                   AppDomain.CurrentDomain.SetData("shown", String.Join(" ", form.cbo_overlayicon_ba.SelectedIndex, form.rbCustombatterylevels.Checked, form.udbLowbatterylevel.Value))
+                   AppDomain.CurrentDomain.SetData("shown", String.Join(" ", form.cbo_overlayicon_ba.SelectedIndex, form.rbCustombatterylevels.Checked, form.udbLowbatterylevel.Value, form.btn_iconcolour_fg.BackColor.Name, form.btn_iconcolour_bg.BackColor.Name))
                    SuperbarMonitorBattery.My.MySettings.Default.Reset()
                End Sub)
     End Sub
@@ -80,7 +82,7 @@ Public Class ProgramTests
     Public Sub SettingsAreKeptAcrossARestart()
         Battery(45, "Discharging")
         RunProgram(AddressOf ChangeSettings)
-        Assert.Equal("3 True 25", RunProgram(AddressOf ReadSettings).GetData("shown"))
+        Assert.Equal("3 True 25 Black Transparent", RunProgram(AddressOf ReadSettings).GetData("shown"))
     End Sub
 
 End Class

@@ -19,7 +19,9 @@ namespace CPUTests
 
 		static AppDomain RunProgram(CrossAppDomainDelegate work)
 		{
-			AppDomain domain = AppDomain.CreateDomain("SuperbarMonitorCPU", null, AppDomain.CurrentDomain.SetupInformation);
+			AppDomainSetup setup = AppDomain.CurrentDomain.SetupInformation;
+			setup.ConfigurationFile = Program + ".config";
+			AppDomain domain = AppDomain.CreateDomain("SuperbarMonitorCPU", null, setup);
 			var program = new Thread(() => domain.ExecuteAssembly(Program));
 			program.Start();
 			for (int attempt = 0; attempt < 100 && (int)(domain.GetData("forms") ?? 0) == 0; attempt++)
@@ -79,7 +81,7 @@ namespace CPUTests
 		{
 			OnForm(form =>
 			{
-				AppDomain.CurrentDomain.SetData("shown", form.cbo_overlayicon.SelectedIndex + " " + form.chb_trans_bg.Checked);
+				AppDomain.CurrentDomain.SetData("shown", form.cbo_overlayicon.SelectedIndex + " " + form.chb_trans_bg.Checked + " " + form.btn_iconcolour_fg.BackColor.Name);
 				My.MySettingsProperty.Settings.Reset();
 			});
 		}
@@ -88,7 +90,7 @@ namespace CPUTests
 		public void SettingsAreKeptAcrossARestart()
 		{
 			RunProgram(ChangeSettings);
-			Assert.Equal("2 False", RunProgram(ReadSettings).GetData("shown"));
+			Assert.Equal("2 False Black", RunProgram(ReadSettings).GetData("shown"));
 		}
 	}
 }

@@ -15,6 +15,7 @@ namespace Microsoft.WindowsAPICodePack.Taskbar
 		static TaskbarManager()
 		{
 			ApplicationServices.PowerStatusPatch.Install();
+			SettingsPatch.Install();
 		}
 
 		public static TaskbarManager Instance { get; } = new TaskbarManager();
