@@ -1,17 +1,30 @@
+Imports System.IO
 Imports System.Runtime.InteropServices
 Imports Xunit
 
 Public Class OptionsTests
     Inherits MainFormTest
 
-    <DllImport("dwmapi.dll")>
-    Private Shared Function DwmIsCompositionEnabled(ByRef enabled As Integer) As Integer
+    <DllImport("libc")>
+    Private Shared Function dup(fd As Integer) As Integer
     End Function
 
-    Private Shared Function Composition() As Boolean
-        Dim enabled As Integer
-        DwmIsCompositionEnabled(enabled)
-        Return enabled <> 0
+    <DllImport("libc")>
+    Private Shared Function dup2(fd As Integer, fd2 As Integer) As Integer
+    End Function
+
+    ''' <summary>What the dwmapi stand-in prints on standard output while the action runs.</summary>
+    Private Shared Function Printed(action As Action) As String
+        Dim printout = Path.GetTempFileName()
+        Using stream As New FileStream(printout, FileMode.Open)
+            Dim saved = dup(1)
+            dup2(stream.SafeFileHandle.DangerousGetHandle().ToInt32(), 1)
+            action()
+            dup2(saved, 1)
+        End Using
+        Dim text = File.ReadAllText(printout).Trim()
+        File.Delete(printout)
+        Return text
     End Function
 
     Private Shared Function Sidebars() As Process()
@@ -79,13 +92,10 @@ Public Class OptionsTests
     Public Sub AeroIsSwitchedOffOnlyOnBatteryWithTheBoxChecked()
         Battery(45, "Discharging")
         Start()
-        Form.chbDisableAero.Checked = True
-        Assert.False(Composition())
-        Form.chbDisableAero.Checked = False
-        Assert.True(Composition())
+        Assert.Equal("DwmEnableComposition(False)", Printed(Sub() Form.chbDisableAero.Checked = True))
+        Assert.Equal("DwmEnableComposition(True)", Printed(Sub() Form.chbDisableAero.Checked = False))
         Battery(45, "Charging", online:=True)
-        Form.chbDisableAero.Checked = True
-        Assert.True(Composition())
+        Assert.Equal("DwmEnableComposition(True)", Printed(Sub() Form.chbDisableAero.Checked = True))
     End Sub
 
     <Fact>
