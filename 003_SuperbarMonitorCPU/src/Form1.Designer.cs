@@ -1044,6 +1044,8 @@ namespace SuperbarMonitor.CPU
 			Overlayicon(null, null);
 			udbhighcpu.Click += TaskBarIcon;
 			udbcriticalcpu.Click += TaskBarIcon;
+			udbhighcpu.ValueChanged += udbhighcpu_ValueChanged;
+			udbcriticalcpu.ValueChanged += udbcriticalcpu_ValueChanged;
 		}
 
 		private void GetSettings()

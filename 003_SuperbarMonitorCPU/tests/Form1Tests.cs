@@ -51,11 +51,9 @@ namespace CPUTests
 		{
 			Start();
 			Form.udbhighcpu.Value = 95;
-			Raise(Form.udbhighcpu, "OnClick");
 			Assert.Equal(89, Form.udbhighcpu.Value);
 			Assert.Equal(89, My.MySettingsProperty.Settings.udbhighcpu);
 			Form.udbcriticalcpu.Value = 0;
-			Raise(Form.udbcriticalcpu, "OnClick");
 			Assert.Equal(0, Form.udbhighcpu.Value);
 			Assert.Equal(0, My.MySettingsProperty.Settings.udbhighcpu);
 			Assert.Equal(0, My.MySettingsProperty.Settings.udbcriticalcpu);
