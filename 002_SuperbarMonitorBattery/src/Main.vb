@@ -6,7 +6,7 @@ Imports Microsoft.WindowsAPICodePack.Dialogs
 
 Public Class Main
 
-   Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As Long) As Long
+   Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
 
    <DllImport("user32.dll", CharSet:=CharSet.Auto)> Private Shared Function RegisterWindowMessage(ByVal lpString As String) As UInteger
    End Function
@@ -360,7 +360,7 @@ Public Class Main
       ' The clone owns its own copy, so the handle can be destroyed straight after.
       Dim MyICONh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyICONh).Clone
-      DestroyIcon(MyICONh.ToInt64)
+      DestroyIcon(MyICONh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       ' TaskbarSmallIcons is 1 when the taskbar uses small buttons. Windows shows no overlay
       ' there, so the rendered image becomes the form icon instead. Any other value, or an absent
@@ -397,7 +397,7 @@ Public Class Main
       Dim myIcon As Icon = Nothing
       Dim MyIcoNh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -440,7 +440,7 @@ Public Class Main
 
       Dim MyIcoNh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -490,7 +490,7 @@ Public Class Main
       Dim myIcon As Icon = Nothing
       Dim MyIcoNh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -536,7 +536,7 @@ Public Class Main
       Dim myIcon As Icon = Nothing
       Dim MyIcoNh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -592,7 +592,7 @@ Public Class Main
       Dim myIcon As Icon = Nothing
       Dim MyIcoNh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
 
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
@@ -656,7 +656,7 @@ Public Class Main
 
       Dim MyIcoNh As IntPtr = BM.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
 
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
@@ -676,7 +676,7 @@ Public Class Main
       Dim myIcon As Icon = Nothing
       Dim MyIcoNh As IntPtr = Bitmap.GetHicon
       myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh.ToInt64)
+      DestroyIcon(MyIcoNh)
       Return myIcon
    End Function
 

@@ -1154,7 +1154,7 @@ namespace SuperbarMonitor.CPU
 		}
 
 		[DllImport("user32", CharSet = CharSet.Ansi, SetLastError = true, ExactSpelling = true)]
-		private static extern long DestroyIcon(long hIcon);
+		private static extern bool DestroyIcon(IntPtr hIcon);
 
 		public void Overlayicon(object sender, EventArgs e)
 		{
@@ -1193,7 +1193,7 @@ namespace SuperbarMonitor.CPU
 			IntPtr thumbIconHandle;
 			thumbIconHandle = bitmap.GetHicon();
 			overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
-			DestroyIcon(thumbIconHandle.ToInt64());
+			DestroyIcon(thumbIconHandle);
 			TBM.SetOverlayIcon(this.Handle, overlayIcon, "OverlayText");
 			object IconSize = My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\Microsoft\\Windows\\CurrentVersion\\Explorer\\Advanced", "TaskbarSmallIcons", null);
 			if (global::Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(IconSize, 1, false)) {
@@ -1223,7 +1223,7 @@ namespace SuperbarMonitor.CPU
 			IntPtr thumbIconHandle;
 			thumbIconHandle = bitmap.GetHicon();
 			overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
-			DestroyIcon(thumbIconHandle.ToInt64());
+			DestroyIcon(thumbIconHandle);
 			TBM.SetOverlayIcon(this.Handle, overlayIcon, "OverlayText");
 			object IconSize = My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\Microsoft\\Windows\\CurrentVersion\\Explorer\\Advanced", "TaskbarSmallIcons", null);
 			if (global::Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(IconSize, 1, false)) {
@@ -1241,7 +1241,7 @@ namespace SuperbarMonitor.CPU
 			IntPtr thumbIconHandle;
 			thumbIconHandle = Bitmap.GetHicon();
 			functionReturnValue = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
-			DestroyIcon(thumbIconHandle.ToInt64());
+			DestroyIcon(thumbIconHandle);
 			return functionReturnValue;
 		}
 
