@@ -1194,6 +1194,8 @@ namespace SuperbarMonitor.CPU
 			thumbIconHandle = bitmap.GetHicon();
 			overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
 			DestroyIcon(thumbIconHandle);
+			graphics.Dispose();
+			bitmap.Dispose();
 			TBM.SetOverlayIcon(this.Handle, overlayIcon, "OverlayText");
 			object IconSize = My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\Microsoft\\Windows\\CurrentVersion\\Explorer\\Advanced", "TaskbarSmallIcons", null);
 			if (global::Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(IconSize, 1, false)) {
@@ -1202,6 +1204,7 @@ namespace SuperbarMonitor.CPU
 			} else {
 				ShowIcon = true;
 				Icon = My.Resources.Resources.programm;
+				overlayIcon.Dispose();
 			}
 		}
 
@@ -1213,17 +1216,23 @@ namespace SuperbarMonitor.CPU
 			SolidBrush myBrush = new SolidBrush(color_bg);
 			graphics.FillRectangle(myBrush, new Rectangle(0, 0, 16, 16));
 			SolidBrush fgBrush = new SolidBrush(color_fg);
+			System.Drawing.Font font = new System.Drawing.Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel);
 			if (pbmaster.Value < 100) {
-				graphics.DrawString(pbmaster.Value.ToString(), new System.Drawing.Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), fgBrush, 1f, -3f);
+				graphics.DrawString(pbmaster.Value.ToString(), font, fgBrush, 1f, -3f);
 			} else {
-				graphics.DrawString(pbmaster.Value.ToString(), new System.Drawing.Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), fgBrush, -1f, -3f);
+				graphics.DrawString(pbmaster.Value.ToString(), font, fgBrush, -1f, -3f);
 			}
-			graphics.DrawString("%", new System.Drawing.Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), fgBrush, 2f, 6f);
+			graphics.DrawString("%", font, fgBrush, 2f, 6f);
 			Icon overlayIcon = null;
 			IntPtr thumbIconHandle;
 			thumbIconHandle = bitmap.GetHicon();
 			overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
 			DestroyIcon(thumbIconHandle);
+			font.Dispose();
+			fgBrush.Dispose();
+			myBrush.Dispose();
+			graphics.Dispose();
+			bitmap.Dispose();
 			TBM.SetOverlayIcon(this.Handle, overlayIcon, "OverlayText");
 			object IconSize = My.MyProject.Computer.Registry.GetValue("HKEY_CURRENT_USER\\Software\\Microsoft\\Windows\\CurrentVersion\\Explorer\\Advanced", "TaskbarSmallIcons", null);
 			if (global::Microsoft.VisualBasic.CompilerServices.Operators.ConditionalCompareObjectEqual(IconSize, 1, false)) {
@@ -1232,6 +1241,7 @@ namespace SuperbarMonitor.CPU
 			} else {
 				ShowIcon = true;
 				Icon = My.Resources.Resources.programm;
+				overlayIcon.Dispose();
 			}
 		}
 
