@@ -319,6 +319,7 @@ Partial Class Main
       Me.nud_refreshrate.Increment = New Decimal(New Integer() {10, 0, 0, 0})
       Me.nud_refreshrate.Location = New System.Drawing.Point(127, 19)
       Me.nud_refreshrate.Maximum = New Decimal(New Integer() {300000, 0, 0, 0})
+      Me.nud_refreshrate.Minimum = New Decimal(New Integer() {10, 0, 0, 0})
       Me.nud_refreshrate.Name = "nud_refreshrate"
       Me.nud_refreshrate.Size = New System.Drawing.Size(44, 20)
       Me.nud_refreshrate.TabIndex = 13

@@ -891,7 +891,7 @@ Public Class Main
    End Sub
 
    Private Sub nud_refreshrate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_refreshrate.ValueChanged
-      ' The interval is in milliseconds; the control allows 0 to 300000 in steps of 10.
+      ' The interval is in milliseconds; the control allows 10 to 300000 in steps of 10.
       Timer1.Interval = Convert.ToInt32(nud_refreshrate.Value)
    End Sub
 End Class

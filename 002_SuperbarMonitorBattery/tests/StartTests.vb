@@ -17,6 +17,9 @@ Public Class StartTests
         Start()
         Form.nud_refreshrate.Value = 2500
         Assert.Equal(2500, Form.Timer1.Interval)
+        Form.nud_refreshrate.Text = "0"
+        Assert.Equal(10D, Form.nud_refreshrate.Value)
+        Assert.Equal(10, Form.Timer1.Interval)
     End Sub
 
     <Fact>
