@@ -225,6 +225,8 @@ Public Class Main
             strRemain = strRemhrs & ":" & "0" & strRemmins
          ElseIf strRemmins.Length = 1 And strRemhrs.Length = 1 Then
             strRemain = "0" & strRemhrs & ":" & "0" & strRemmins
+         ElseIf strRemmins.Length > 1 And strRemhrs.Length > 1 Then
+            strRemain = strRemhrs & ":" & strRemmins
          End If
          Return strRemain
       Else
@@ -326,9 +328,9 @@ Public Class Main
 
    '***** Iconmanagement *****
    Private Sub Icon_PowerSource()
-      ' Online shows the AC image and Offline the battery image. Status Unknown is reached only
-      ' when the line status is neither.
-      If power.PowerLineStatus = PowerLineStatus.Online Then
+      ' Online shows the AC image (without a battery the plain AC one) and Offline the battery
+      ' image. Status Unknown is reached only when the line status is neither.
+      If power.PowerLineStatus = PowerLineStatus.Online And power.BatteryChargeStatus <> BatteryChargeStatus.NoSystemBattery Then
          TBM.SetOverlayIcon(Me.Handle, My.Resources.battac, "battac")
          NotifyIcon1.Icon = My.Resources.battac
       ElseIf power.PowerLineStatus = PowerLineStatus.Offline Then
