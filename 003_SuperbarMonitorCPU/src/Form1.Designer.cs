@@ -13,8 +13,6 @@ namespace SuperbarMonitor.CPU
         public Form1()
         {
             Load += Form1_Load;
-            color_bg = new Color();
-            color_fg = new Color();
             TBM = Microsoft.WindowsAPICodePack.Taskbar.TaskbarManager.Instance;
             InitializeComponent();
         }
@@ -1013,10 +1011,10 @@ namespace SuperbarMonitor.CPU
 		{
 			float cpuload = perfCounter.NextValue();
 			int loadInt;
-			if ((cpuload >= 0))
+			if (cpuload >= 0)
 			{
 				loadInt = (int) Math.Round(cpuload);
-				lblcpu.Text = Convert.ToString((int) Math.Round(cpuload)) + " %";
+				lblcpu.Text = Convert.ToString(loadInt) + " %";
 			}
 			else
 			{
@@ -1189,10 +1187,8 @@ namespace SuperbarMonitor.CPU
 			Bitmap bitmap = new Bitmap(16, 16);
 			Graphics graphics = Graphics.FromImage(bitmap);
 			graphics.FillRectangle(Brushes.Transparent, new Rectangle(0, 0, 16, 16));
-			Icon overlayIcon = null;
-			IntPtr thumbIconHandle;
-			thumbIconHandle = bitmap.GetHicon();
-			overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
+			IntPtr thumbIconHandle = bitmap.GetHicon();
+			Icon overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
 			DestroyIcon(thumbIconHandle);
 			graphics.Dispose();
 			bitmap.Dispose();
@@ -1223,10 +1219,8 @@ namespace SuperbarMonitor.CPU
 				graphics.DrawString(pbmaster.Value.ToString(), font, fgBrush, -1f, -3f);
 			}
 			graphics.DrawString("%", font, fgBrush, 2f, 6f);
-			Icon overlayIcon = null;
-			IntPtr thumbIconHandle;
-			thumbIconHandle = bitmap.GetHicon();
-			overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
+			IntPtr thumbIconHandle = bitmap.GetHicon();
+			Icon overlayIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
 			DestroyIcon(thumbIconHandle);
 			font.Dispose();
 			fgBrush.Dispose();
@@ -1247,12 +1241,10 @@ namespace SuperbarMonitor.CPU
 
 		private Icon ConvertBitmap2Icon(Bitmap Bitmap)
 		{
-			Icon functionReturnValue = null;
-			IntPtr thumbIconHandle;
-			thumbIconHandle = Bitmap.GetHicon();
-			functionReturnValue = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
+			IntPtr thumbIconHandle = Bitmap.GetHicon();
+			Icon bitmapIcon = (Icon)Icon.FromHandle(thumbIconHandle).Clone();
 			DestroyIcon(thumbIconHandle);
-			return functionReturnValue;
+			return bitmapIcon;
 		}
 
 		private void AddCurrentKey(string name, string path)
@@ -1300,7 +1292,7 @@ namespace SuperbarMonitor.CPU
 		private void udbhighcpu_ValueChanged(object sender, EventArgs e)
 		{
 			if (udbhighcpu.Value > udbcriticalcpu.Value) {
-				if ((udbcriticalcpu.Value == 0)) {
+				if (udbcriticalcpu.Value == 0) {
 					udbhighcpu.Value = udbcriticalcpu.Value;
 				} else {
 					udbhighcpu.Value = udbcriticalcpu.Value - 1;
@@ -1313,7 +1305,7 @@ namespace SuperbarMonitor.CPU
 		{
 			My.MySettingsProperty.Settings.udbcriticalcpu = udbcriticalcpu.Value;
 			if (udbhighcpu.Value > udbcriticalcpu.Value) {
-				if ((udbcriticalcpu.Value == 0)) {
+				if (udbcriticalcpu.Value == 0) {
 					udbhighcpu.Value = udbcriticalcpu.Value;
 				} else {
 					udbhighcpu.Value = udbcriticalcpu.Value - 1;
