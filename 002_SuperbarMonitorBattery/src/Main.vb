@@ -197,7 +197,6 @@ Public Class Main
    Private Function calctime()
       If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And _
          Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.IsBatteryPresent = True Then
-         Dim currentBatteryState As Microsoft.WindowsAPICodePack.ApplicationServices.BatteryState = Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.GetCurrentBatteryState()
          Dim tempSeconds As Long
          Dim Remhrs As Long
          Dim strRemain As String
@@ -208,10 +207,10 @@ Public Class Main
          ' Worked example: 5400 s gives 1 h, remainder 1800, 30 min, 0 s, which formats as
          ' "01:30". 3900 s gives "01:05" and 36300 s gives "10:05".
          tempSeconds = power.BatteryLifeRemaining
-         Remhrs = CLng(tempSeconds \ 3600)
+         Remhrs = tempSeconds \ 3600
          tempSeconds = tempSeconds Mod 3600
-         Remmins = CLng(tempSeconds \ 60)
-         Remsecs = CLng(tempSeconds Mod 60)
+         Remmins = tempSeconds \ 60
+         Remsecs = tempSeconds Mod 60
          strRemhrs = CStr(Remhrs)
          strRemmins = CStr(Remmins)
          strRemain = "na"
@@ -558,7 +557,6 @@ Public Class Main
       Dim SBf As New SolidBrush(color_fg)
       Dim strdischargerate As String
       If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.IsBatteryPresent Then
-         Dim currentBatteryState As Microsoft.WindowsAPICodePack.ApplicationServices.BatteryState = Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.GetCurrentBatteryState()
          If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.BatteryLifePercent < 100 Then
             Graphic.DrawString(Me.pgbBatteryLifePercent.Value.ToString(), New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 1, -3)
          Else
