@@ -132,10 +132,10 @@ Public Class Main
       Me.lblPowerSource2.Text = Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource.ToString()
       If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.IsBatteryPresent = True Then
          Dim currentBatteryState As Microsoft.WindowsAPICodePack.ApplicationServices.BatteryState = Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.GetCurrentBatteryState()
-         Dim myobj As Object = calctime()
+         Dim timeRemaining As Object = calctime()
          ' This comparison runs before the label is overwritten below, so the overlay is redrawn
          ' whenever the new time text differs from the one last shown.
-         If Not Me.lblEstimatedTimeRemaining2.Text = myobj Then Overlayicon(Nothing, Nothing)
+         If Not Me.lblEstimatedTimeRemaining2.Text = timeRemaining Then Overlayicon(Nothing, Nothing)
          Me.lblBatteryLifePercent2.Text = Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.BatteryLifePercent.ToString() & " %"
          ' The bar keeps its 0–100 range, matching the percent. Other methods read Value back as
          ' the current percent.
@@ -148,7 +148,7 @@ Public Class Main
             Me.lblDischargeRate2.Text = currentBatteryState.DischargeRate.ToString() & " mW/h"
             ' Time and rate are shown only on battery. This label text is what the comparison
             ' above checks on the next call.
-            Me.lblEstimatedTimeRemaining2.Text = CStr(myobj)
+            Me.lblEstimatedTimeRemaining2.Text = CStr(timeRemaining)
             Me.lblEstimatedTimeRemaining1.Enabled = True
             Me.lblDischargeRate1.Enabled = True
             Me.lblCurrentCharge1.Enabled = True
@@ -359,9 +359,9 @@ Public Class Main
       Dim myIcon As Icon = Nothing
       ' GetHicon creates an unmanaged icon handle that Icon.FromHandle does not take ownership of.
       ' The clone owns its own copy, so the handle can be destroyed straight after.
-      Dim MyICONh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyICONh).Clone
-      DestroyIcon(MyICONh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       ' TaskbarSmallIcons is 1 when the taskbar uses small buttons. Windows shows no overlay
       ' there, so the rendered image becomes the form icon instead. Any other value, or an absent
@@ -396,9 +396,9 @@ Public Class Main
          Graphic.DrawString("AC", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, -3)
       End If
       Dim myIcon As Icon = Nothing
-      Dim MyIcoNh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -439,9 +439,9 @@ Public Class Main
       End If
       Dim myIcon As Icon = Nothing
 
-      Dim MyIcoNh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -470,28 +470,28 @@ Public Class Main
       ' six-character "-12345" draws "12.3" (12.345 W) and a five-character "-8765" draws "8.7".
       ' Other lengths draw "AC".
       If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And strdischargerate.Length = 6 Then
-         Dim strdischargerate4 As String = strdischargerate.Substring(1, 2)
-         Dim strdischargerate1 As String = "."
-         Dim strdischargerate2 As String = strdischargerate.Substring(3, 1)
-         Graphic.DrawString(strdischargerate4, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, -3)
-         Graphic.DrawString(strdischargerate1, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, -3)
-         Graphic.DrawString(strdischargerate2, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 10, -3)
+         Dim strdischargewatts As String = strdischargerate.Substring(1, 2)
+         Dim strdecimalpoint As String = "."
+         Dim strdischargetenths As String = strdischargerate.Substring(3, 1)
+         Graphic.DrawString(strdischargewatts, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, -3)
+         Graphic.DrawString(strdecimalpoint, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, -3)
+         Graphic.DrawString(strdischargetenths, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 10, -3)
          Graphic.DrawString("W/h", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, 6)
       ElseIf Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And strdischargerate.Length = 5 Then
-         Dim strdischargerate3 As String = strdischargerate.Substring(1, 1)
-         Dim strdischargerate0 As String = "."
-         Dim strdischargerate1 As String = strdischargerate.Substring(2, 1)
-         Graphic.DrawString(strdischargerate3, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, -3)
-         Graphic.DrawString(strdischargerate0, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 4, -3)
-         Graphic.DrawString(strdischargerate1, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, -3)
+         Dim strdischargewatts As String = strdischargerate.Substring(1, 1)
+         Dim strdecimalpoint As String = "."
+         Dim strdischargetenths As String = strdischargerate.Substring(2, 1)
+         Graphic.DrawString(strdischargewatts, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, -3)
+         Graphic.DrawString(strdecimalpoint, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 4, -3)
+         Graphic.DrawString(strdischargetenths, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, -3)
          Graphic.DrawString("W/h", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, 6)
       Else
          Graphic.DrawString("AC", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, -3)
       End If
       Dim myIcon As Icon = Nothing
-      Dim MyIcoNh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -535,9 +535,9 @@ Public Class Main
          Graphic.DrawString("AC", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, 6)
       End If
       Dim myIcon As Icon = Nothing
-      Dim MyIcoNh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
       If value = 1 Then
@@ -573,26 +573,26 @@ Public Class Main
       End If
       ' The rate takes the lower row here, with the same digit slicing as icon_charge.
       If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And strdischargerate.Length = 6 Then
-         Dim strdischargerate4 As String = strdischargerate.Substring(1, 2)
-         Dim strdischargerate1 As String = "."
-         Dim strdischargerate2 As String = strdischargerate.Substring(3, 1)
-         Graphic.DrawString(strdischargerate4, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, 6)
-         Graphic.DrawString(strdischargerate1, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
-         Graphic.DrawString(strdischargerate2, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 10, 6)
+         Dim strdischargewatts As String = strdischargerate.Substring(1, 2)
+         Dim strdecimalpoint As String = "."
+         Dim strdischargetenths As String = strdischargerate.Substring(3, 1)
+         Graphic.DrawString(strdischargewatts, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, 6)
+         Graphic.DrawString(strdecimalpoint, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
+         Graphic.DrawString(strdischargetenths, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 10, 6)
       ElseIf Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And strdischargerate.Length = 5 Then
-         Dim strdischargerate3 As String = strdischargerate.Substring(1, 1)
-         Dim strdischargerate0 As String = "."
-         Dim strdischargerate1 As String = strdischargerate.Substring(2, 1)
-         Graphic.DrawString(strdischargerate3, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, 6)
-         Graphic.DrawString(strdischargerate0, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 4, 6)
-         Graphic.DrawString(strdischargerate1, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
+         Dim strdischargewatts As String = strdischargerate.Substring(1, 1)
+         Dim strdecimalpoint As String = "."
+         Dim strdischargetenths As String = strdischargerate.Substring(2, 1)
+         Graphic.DrawString(strdischargewatts, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, 6)
+         Graphic.DrawString(strdecimalpoint, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 4, 6)
+         Graphic.DrawString(strdischargetenths, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
       Else
          Graphic.DrawString("AC", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, 6)
       End If
       Dim myIcon As Icon = Nothing
-      Dim MyIcoNh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
 
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
@@ -622,9 +622,9 @@ Public Class Main
          If strremain.Length < 3 Or strremain = "calculating" Then
             Graphic.DrawString("na", New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), New SolidBrush(color_fg), 0, -3)
          Else
-            Dim strremhrstring As String = ":"
+            Dim strremminsstring As String = ":"
             Graphic.DrawString(strremhrs, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, -3)
-            Graphic.DrawString(strremhrstring, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 2, -3)
+            Graphic.DrawString(strremminsstring, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 2, -3)
             Graphic.DrawString(strremmins, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 5, -3)
          End If
       Else
@@ -638,25 +638,25 @@ Public Class Main
          strdischargerate = "AC"
       End If
       If Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And strdischargerate.Length = 6 Then
-         Dim strdischargerate4 As String = strdischargerate.Substring(1, 2)
-         Dim strdischargerate1 As String = "."
-         Dim strdischargerate2 As String = strdischargerate.Substring(3, 1)
-         Graphic.DrawString(strdischargerate4, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, 6)
-         Graphic.DrawString(strdischargerate1, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
-         Graphic.DrawString(strdischargerate2, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 10, 6)
+         Dim strdischargewatts As String = strdischargerate.Substring(1, 2)
+         Dim strdecimalpoint As String = "."
+         Dim strdischargetenths As String = strdischargerate.Substring(3, 1)
+         Graphic.DrawString(strdischargewatts, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, -2, 6)
+         Graphic.DrawString(strdecimalpoint, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
+         Graphic.DrawString(strdischargetenths, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 10, 6)
       ElseIf Microsoft.WindowsAPICodePack.ApplicationServices.PowerManager.PowerSource = Microsoft.WindowsAPICodePack.ApplicationServices.PowerSource.Battery And strdischargerate.Length = 5 Then
-         Dim strdischargerate3 As String = strdischargerate.Substring(1, 1)
-         Dim strdischargerate0 As String = "."
-         Dim strdischargerate1 As String = strdischargerate.Substring(2, 1)
-         Graphic.DrawString(strdischargerate3, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, 6)
-         Graphic.DrawString(strdischargerate0, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 4, 6)
-         Graphic.DrawString(strdischargerate1, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
+         Dim strdischargewatts As String = strdischargerate.Substring(1, 1)
+         Dim strdecimalpoint As String = "."
+         Dim strdischargetenths As String = strdischargerate.Substring(2, 1)
+         Graphic.DrawString(strdischargewatts, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 0, 6)
+         Graphic.DrawString(strdecimalpoint, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 4, 6)
+         Graphic.DrawString(strdischargetenths, New Font("Courier", 9, FontStyle.Regular, GraphicsUnit.Pixel), SBf, 7, 6)
       End If
       Dim myIcon As Icon = Nothing
 
-      Dim MyIcoNh As IntPtr = BM.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = BM.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       TBM.SetOverlayIcon(Me.Handle, myIcon, "OverlayText")
 
       Dim value As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "TaskbarSmallIcons", Nothing)
@@ -674,9 +674,9 @@ Public Class Main
    ''' </summary>
    Private Function ConvertBitmap2Icon(ByVal Bitmap As Bitmap) As Icon
       Dim myIcon As Icon = Nothing
-      Dim MyIcoNh As IntPtr = Bitmap.GetHicon
-      myIcon = Icon.FromHandle(MyIcoNh).Clone
-      DestroyIcon(MyIcoNh)
+      Dim MyIconHandle As IntPtr = Bitmap.GetHicon
+      myIcon = Icon.FromHandle(MyIconHandle).Clone
+      DestroyIcon(MyIconHandle)
       Return myIcon
    End Function
 
